@@ -152,7 +152,7 @@ Public Class frmLauncher
                 ' N keeps the designer's black BackColor with no image.
                 Case "N"
                 Case "Y"
-                    Dim Img As Image = Image.FromFile(Application.StartupPath & "\media\background.png")
+                    Dim Img As Image = Image.FromFile(IO.Path.Combine(Application.StartupPath, "media", "background.png"))
                     Me.BackgroundImage = Img
             End Select
         Catch
@@ -224,9 +224,9 @@ Public Class frmLauncher
 
     'Cycle the levels folder, load thumbnail pics and allow launching of each besides level 1
     Private Sub loadLevels()
-        ' Fills pic1 to pic10 from the subfolders of levels. A folder's position in the
-        ' GetDirectories enumeration is its level number, and therefore also decides which
-        ' folder's setup.ini unlocks the next level.
+        ' Fills pic1 to pic10 from the subfolders of levels. A folder's position in name order
+        ' is its level number, and therefore also decides which folder's setup.ini unlocks the
+        ' next level.
         Try
 
             Dim Pic As Integer
@@ -244,7 +244,7 @@ Public Class frmLauncher
 
             'load each directory in the levels folder and anything in that directory, then load it into the proper thumbnail box we created within the design tab
             'rename each thumbnail picturebox according to the level folder name to be launched
-            For Each dir In System.IO.Directory.GetDirectories(Application.StartupPath & "\levels")
+            For Each dir In System.IO.Directory.GetDirectories(Application.StartupPath & "\levels").OrderBy(Function(d) d)
                 ' A folder named X is expected to contain X.exe, with the thumbnail X.png placed
                 ' beside the folder in levels.
                 Dim fNewInfo = New System.IO.DirectoryInfo(dir)
@@ -732,7 +732,12 @@ Public Class frmLauncher
     Private Sub btnWebsite_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWebsite.Click
         Try
             ' Process.Start with a URL opens it in the system's default handler for that address.
-            Process.Start(website)
+            ' Mono does not hand a URL to xdg-open, so on Unix xdg-open is started with it.
+            If Environment.OSVersion.Platform = PlatformID.Unix Then
+                Process.Start("xdg-open", website)
+            Else
+                Process.Start(website)
+            End If
         Catch
             MsgBox("Link incorrect or not found.", MsgBoxStyle.OkOnly, "LINK ERROR")
         End Try
