@@ -18,8 +18,9 @@ Public Class Launcher
     Public Sub New(ByVal iniLines() As String)
         Dim bin = AppDomain.CurrentDomain.BaseDirectory
         Dim config = New DirectoryInfo(bin).Parent.Name
-        Dim built = Path.Combine(bin, "..", "..", "..", "..", "src", "bin", config, "net48")
-        standIn = Path.GetFullPath(Path.Combine(bin, "..", "..", "..", "..", "stubs", "bin", config, "net48", "StandIn.exe"))
+        Dim root = Path.Combine(bin, "..", "..", "..", "..")
+        Dim built = Path.Combine(root, "src", "bin", config, "net48")
+        standIn = Path.GetFullPath(Path.Combine(root, "stubs", "bin", config, "net48", "StandIn.exe"))
         'What the build puts there, without what the start command laid out or the stand-ins wrote
         Directory.CreateDirectory(Path.Combine(Folder, "media"))
         For Each file In Directory.GetFiles(built).Concat(Directory.GetFiles(Path.Combine(built, "media")))

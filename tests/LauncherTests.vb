@@ -105,19 +105,19 @@ Public Class LauncherTests
         End Using
     End Sub
 
-    'Each bad setup shows its message and the program ends once it is answered
+    'Each bad setup shows its message and the program ends once it is answered. No case has
+    'media/background.png: only the background one reaches that line.
     <Fact>
     Public Sub BadSetupShowsMessageAndEnds()
-        Dim noBackground = Launcher.Ini(background:="Y")
         Dim cases = {
             New Object() {Nothing, "LAUNCHER.INI ERROR", 0},
             New Object() {Launcher.Ini(game:=""), "LAUNCHER.INI ERROR", 0},
             New Object() {Launcher.Ini().Take(3).ToArray(), "LAUNCHER.INI ERROR", 0},
-            New Object() {noBackground, "LAUNCHER.INI ERROR", 0},
+            New Object() {Launcher.Ini(background:="Y"), "LAUNCHER.INI ERROR", 0},
             New Object() {Launcher.Ini(showLevels:="Y"), AppTitle, 11}}
         For Each c In cases
             Using launcher As New Launcher(c(0))
-                If c(0) Is noBackground Then File.Delete(Path.Combine(launcher.Folder, "media", "background.png"))
+                File.Delete(Path.Combine(launcher.Folder, "media", "background.png"))
                 For level As Integer = 1 To c(2)
                     launcher.AddLevel("Level" & level.ToString("00"))
                 Next
