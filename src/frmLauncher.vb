@@ -52,8 +52,8 @@ Public Class frmLauncher
     Private Sub config()
         'Open the launcher.ini file to read the initial configurations
         Try
-            ' File number 1 stays open for all the LineInput(1) calls below, so no other code may
-            ' reuse number 1 while config runs.
+            ' File number 1 stays open for all the LineInput(1) calls below and is closed once the
+            ' last entry is read, so no other code may reuse number 1 while config runs.
             FileOpen(1, Application.StartupPath & "\launcher.ini", OpenMode.Input)
         Catch
             MsgBox("launcher.ini was not found. Make sure the file is in the Application.StartupPath. Program will end.", MsgBoxStyle.OkOnly, "LAUNCHER.INI ERROR")
@@ -103,10 +103,10 @@ Public Class frmLauncher
         End Try
 
         Try
-            ' Lowercased before matching, so "None" or "NONE" also hides the button. The stored
-            ' URL is lowercased as well.
-            Line = LCase(LineInput(1))
-            Select Case Line
+            ' Lowercased for matching only, so "None" or "NONE" also hides the button. The stored
+            ' URL keeps its case.
+            Line = LineInput(1)
+            Select Case LCase(Line)
                 Case Nothing
                     MsgBox("Website is blank. Make sure the entry is URL or none. Program will end.", MsgBoxStyle.OkOnly, "LAUNCHER.INI ERROR")
                     End
@@ -172,8 +172,8 @@ Public Class frmLauncher
                     pnlLevels.Dispose()
                     lblSelect.Dispose()
                     ' The designer hides btnPlay because it sits inside the area the level panel
-                    ' covers. It is only shown once the panel is gone.
-                    btnPlay.Visible = True
+                    ' covers. It is only shown once the panel is gone, unless the game is none.
+                    btnPlay.Visible = btnPlay.Enabled
                 Case "Y"
                     ' loadLevels runs before restrictLevels and levelMessage are read. That is
                     ' fine because both are only used later, when a thumbnail is clicked.
@@ -219,6 +219,7 @@ Public Class frmLauncher
             MsgBox("There was an error reading Level message text in the .ini file. Make sure the entry is 'Default' or 'your custom message'. Program will end.", MsgBoxStyle.OkOnly, "LAUNCHER.INI ERROR")
             End
         End Try
+        FileClose(1)
 
     End Sub
 
@@ -405,7 +406,7 @@ Public Class frmLauncher
             Do Until EOF(2)
                 ' With restrictions off, the first line read launches the level whatever its text.
                 ' The setup.ini must still exist and hold at least one line. A missing file goes
-                ' to the silent Catch below, and an empty one shows the locked message.
+                ' to the Catch below, which says so, and an empty one shows the locked message.
                 If LCase(LineInput(2)) = "levelcompleted=1" Or restrictLevels = False Then
                     Try
                         ' Music is stopped and the button text reset, so pressing Music afterwards
@@ -432,6 +433,7 @@ Public Class frmLauncher
             End If
             FileClose(2)
         Catch ex As Exception
+            MsgBox("The previous level's setup.ini is incorrect or not found.", MsgBoxStyle.OkOnly, "LEVEL ERROR")
         End Try
     End Sub
 
@@ -464,6 +466,7 @@ Public Class frmLauncher
             End If
             FileClose(2)
         Catch ex As Exception
+            MsgBox("The previous level's setup.ini is incorrect or not found.", MsgBoxStyle.OkOnly, "LEVEL ERROR")
         End Try
     End Sub
 
@@ -496,6 +499,7 @@ Public Class frmLauncher
             End If
             FileClose(2)
         Catch ex As Exception
+            MsgBox("The previous level's setup.ini is incorrect or not found.", MsgBoxStyle.OkOnly, "LEVEL ERROR")
         End Try
     End Sub
 
@@ -528,6 +532,7 @@ Public Class frmLauncher
             End If
             FileClose(2)
         Catch ex As Exception
+            MsgBox("The previous level's setup.ini is incorrect or not found.", MsgBoxStyle.OkOnly, "LEVEL ERROR")
         End Try
     End Sub
 
@@ -560,6 +565,7 @@ Public Class frmLauncher
             End If
             FileClose(2)
         Catch ex As Exception
+            MsgBox("The previous level's setup.ini is incorrect or not found.", MsgBoxStyle.OkOnly, "LEVEL ERROR")
         End Try
     End Sub
 
@@ -592,6 +598,7 @@ Public Class frmLauncher
             End If
             FileClose(2)
         Catch ex As Exception
+            MsgBox("The previous level's setup.ini is incorrect or not found.", MsgBoxStyle.OkOnly, "LEVEL ERROR")
         End Try
     End Sub
 
@@ -624,6 +631,7 @@ Public Class frmLauncher
             End If
             FileClose(2)
         Catch ex As Exception
+            MsgBox("The previous level's setup.ini is incorrect or not found.", MsgBoxStyle.OkOnly, "LEVEL ERROR")
         End Try
     End Sub
 
@@ -656,6 +664,7 @@ Public Class frmLauncher
             End If
             FileClose(2)
         Catch ex As Exception
+            MsgBox("The previous level's setup.ini is incorrect or not found.", MsgBoxStyle.OkOnly, "LEVEL ERROR")
         End Try
     End Sub
 
@@ -688,6 +697,7 @@ Public Class frmLauncher
             End If
             FileClose(2)
         Catch ex As Exception
+            MsgBox("The previous level's setup.ini is incorrect or not found.", MsgBoxStyle.OkOnly, "LEVEL ERROR")
         End Try
     End Sub
 

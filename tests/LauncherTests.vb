@@ -54,9 +54,13 @@ Public Class LauncherTests
             Assert.Contains("Level2.exe", launcher.Log(Path.Combine("levels", "Level2")))
         End Using
         Using launcher As New Launcher(Launcher.Ini(showLevels:="Y", restrict:="N"))
-            launcher.AddLevel("Level1", "levelcompleted=0")
+            launcher.AddLevel("Level1", Nothing)
             launcher.AddLevel("Level2")
             launcher.Start()
+            launcher.ClickLevel(2)
+            Assert.NotEqual("", launcher.Window("LEVEL ERROR"))
+            launcher.Click("OK")
+            File.WriteAllText(Path.Combine(launcher.Folder, "levels", "Level1", "setup.ini"), "levelcompleted=0" & vbLf)
             launcher.ClickLevel(2)
             Assert.Contains("Level2.exe", launcher.Log(Path.Combine("levels", "Level2")))
         End Using
@@ -76,11 +80,11 @@ Public Class LauncherTests
     End Sub
 
     <Fact>
-    Public Sub WebsiteOpensLowercasedUrlInBrowser()
+    Public Sub WebsiteOpensUrlAsWrittenInBrowser()
         Using launcher As New Launcher(Launcher.Ini(website:="HTTP://Example.COM/Page"))
             launcher.Start()
             launcher.Click("Website")
-            Assert.Contains("http://example.com/page", launcher.Log(""))
+            Assert.Contains("HTTP://Example.COM/Page", launcher.Log(""))
         End Using
     End Sub
 
