@@ -61,14 +61,12 @@ Public Class frmLauncher
         End Try
 
         'Go through each line of the initialization file and load it into our designated variable.
-        Dim appIcon As Icon
         Dim Line As String
         Try
             ' LineInput throws once the file runs out of lines, so a launcher.ini with too few
             ' lines lands in the Catch of the first missing entry and ends the program.
             Line = LineInput(1)
-            appIcon = New Icon(Line)
-            Me.Icon = appIcon
+            Me.Icon = New Icon(Line)
         Catch
             MsgBox("Application Icon is blank, incorrect or not found. Make sure the entry is correct and the icon is in the Application.StartupPath. Program will end.", MsgBoxStyle.OkOnly, "LAUNCHER.INI ERROR")
             End
@@ -152,8 +150,7 @@ Public Class frmLauncher
                 ' N keeps the designer's black BackColor with no image.
                 Case "N"
                 Case "Y"
-                    Dim Img As Image = Image.FromFile(IO.Path.Combine(Application.StartupPath, "media", "background.png"))
-                    Me.BackgroundImage = Img
+                    Me.BackgroundImage = Image.FromFile(IO.Path.Combine(Application.StartupPath, "media", "background.png"))
             End Select
         Catch
             MsgBox("Background image incorrect or not found. Make sure the entry is correct. Program will end.", MsgBoxStyle.OkOnly, "LAUNCHER.INI ERROR")
@@ -710,8 +707,7 @@ Public Class frmLauncher
     Private Sub btnMusic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMusic.Click
         ' The button text is the only record of whether music is playing. "Quiet" means it is
         ' playing, and "Music" means it is stopped. Any other text makes a click do nothing.
-        Dim ctl = btnMusic.Text
-        Select Case ctl
+        Select Case btnMusic.Text
             Case "Quiet"
                 btnMusic.Text = "Music"
                 My.Computer.Audio.Stop()
