@@ -81,7 +81,7 @@ Public Class frmLauncher
         End Try
 
         Try
-            GameFile = (LineInput(1))
+            GameFile = LineInput(1)
             ' VB string comparison treats Nothing and "" as equal, so a blank line matches this
             ' case.
             Select Case GameFile
